@@ -1,0 +1,38 @@
+Public Class GetCount
+
+
+
+    Public Sub New()
+
+    End Sub
+    Public Function Returncount(ByVal maildetail As String) As Long
+        Try
+        
+        ' Field order: 0 user, 1 host, 3 password, 4 Boolean text; field 2 is skipped.
+        Dim mailarray As String() = maildetail.Split(","c)
+            Dim username As String = mailarray(0)
+            Dim containingmailhost As String = mailarray(1)
+            Dim password As String = mailarray(3)
+            Dim ssl As Boolean = CBool(mailarray(4))
+
+
+            Dim mymailMan As New Chilkat.MailMan
+            Dim mysuccess As Boolean
+            mysuccess = mymailMan.UnlockComponent("YOUR_CHILKAT_UNLOCK_CODE")
+
+            mymailMan.MailHost = containingmailhost
+            mymailMan.PopUsername = username
+            mymailMan.PopPassword = password
+            Dim cnt As Long = mymailMan.GetMailboxCount
+            Return cnt
+        Catch ex As Exception
+            ' Too few fields, bad Boolean text or a POP3 failure all end here, so 0 looks the same
+            ' as an empty mailbox.
+            Return 0
+        End Try
+        
+    End Function
+
+    
+
+End Class

@@ -1,0 +1,63 @@
+Imports System.Text
+
+Module SaveList
+    ''' <summary>
+    ''' Writes every row's first column, one per line, overwriting the file. An empty list writes no
+    ''' file and shows no message.
+    ''' </summary>
+    Public Sub Savetext(savefilepath As String, Optional savesel As Boolean = False)
+
+        If Form1.ListViewEx1.Items.Count > 0 Then
+            Dim sb = New StringBuilder
+
+            For i As Integer = 0 To Form1.ListViewEx1.Items.Count - 1
+
+                sb.AppendLine(Form1.ListViewEx1.Items(i).Text)
+            Next
+
+            System.IO.File.WriteAllText(savefilepath, sb.ToString())
+
+            MsgBox("Successfully saved as " + savefilepath)
+
+        End If
+
+    End Sub
+
+    Public Sub Savecsv(savefilepath As String, Optional savesel As Boolean = False)
+        If Form1.ListViewEx1.Items.Count > 0 Then
+            Dim sb = New StringBuilder
+
+            For i As Integer = 0 To Form1.ListViewEx1.Items.Count - 1
+
+                ' Each row needs at least four columns, since SubItems(3) is read.
+                sb.AppendLine(Form1.ListViewEx1.Items(i).Text & "," & Form1.ListViewEx1.Items(i).SubItems(1).Text & "," & Form1.ListViewEx1.Items(i).SubItems(2).Text & "," & Form1.ListViewEx1.Items(i).SubItems(3).Text)
+            Next
+
+
+            System.IO.File.WriteAllText(savefilepath, sb.ToString())
+
+            MsgBox("Successfully saved as " + savefilepath)
+
+        End If
+
+    End Sub
+
+    Public Sub Saveexcel(savefilepath As String, Optional savesel As Boolean = False)
+
+        If Form1.ListViewEx1.Items.Count > 0 Then
+            Dim sb = New StringBuilder
+
+            For i As Integer = 0 To Form1.ListViewEx1.Items.Count - 1
+
+                ' Builds the same comma-separated lines as Savecsv, so the result is plain text.
+                sb.AppendLine(Form1.ListViewEx1.Items(i).Text & "," & Form1.ListViewEx1.Items(i).SubItems(1).Text & "," & Form1.ListViewEx1.Items(i).SubItems(2).Text & "," & Form1.ListViewEx1.Items(i).SubItems(3).Text)
+            Next
+
+
+            System.IO.File.WriteAllText(savefilepath, sb.ToString())
+
+            MsgBox("Successfully saved as " + savefilepath)
+
+        End If
+    End Sub
+End Module
