@@ -1,7 +1,7 @@
 Module CheckLicense
     Public Function Checklicense() As Boolean
         Try
-            Return Decrypt(My.Settings.FullVersion, "extractorpro")
+            Return Crypto.Decrypt(My.Settings.FullVersion, "extractorpro")
         Catch ex As Exception
             Return False
         End Try

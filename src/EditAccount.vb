@@ -235,5 +235,27 @@ Public Class EditAccount
     End Sub
 
     Private Sub EditAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Table2TableAdapter.Fill(DataSet1.Table2)
+
+        ' The dialog opens on the queue row selected in the main window, in its column order.
+        Dim cq As Integer = Form1.ListViewEx2.SelectedIndices.Item(0)
+        Dim account As ListViewItem = Form1.ListViewEx2.Items.Item(cq)
+        TextBoxX1.Text = account.Text
+        TextBoxX3.Text = account.SubItems.Item(1).Text
+        IntegerInput1.Value = CInt(account.SubItems.Item(2).Text)
+        TextBoxX2.Text = Crypto.Decrypt(account.SubItems.Item(3).Text, "astgd")
+        CheckBoxX1.Checked = CBool(account.SubItems.Item(4).Text)
+        ComboBoxEx1.SelectedIndex = If(account.SubItems.Item(7).Text = "POP", 1, 0)
+        ' "All" (or the empty folders of a stored account) means the filter is off; otherwise the
+        ' stored folders are selected again.
+        Dim folders As String = account.SubItems.Item(8).Text
+        ListBox1.ClearSelected()
+        SwitchButton1.Value = (folders <> "All" And folders <> "")
+        If SwitchButton1.Value = True Then
+            For Each folder As String In folders.Split("|"c)
+                Dim i As Integer = ListBox1.FindStringExact(folder)
+                If i >= 0 Then ListBox1.SetSelected(i, True)
+            Next
+        End If
     End Sub
 End Class

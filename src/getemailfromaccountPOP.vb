@@ -151,15 +151,19 @@ Public Class GetEmailFromAccountPOP
                     emailarray.Append(emailtowrite)
                 Next
 
-                If processemailbody = True Then
+                If processemailbody = True Or processattachment = True Then
 
                     Dim longeml As Chilkat.Email
-                    ' The header-only message has no body, so the complete message is fetched.
-                    ' After a cancel, every later fetch is aborted as well, because canceltask
-                    ' stays True, and those bodies are skipped.
+                    ' The header-only message has no body or attachments, so the complete message
+                    ' is fetched. After a cancel, every later fetch is aborted as well, because
+                    ' canceltask stays True, and those messages are skipped.
                     longeml = mailman.GetFullEmail(eml)
 
-                    If Not longeml Is Nothing Then
+                    If Not longeml Is Nothing And processattachment = True Then
+                        longeml.SaveAllAttachments(saveattachdir)
+                    End If
+
+                    If Not longeml Is Nothing And processemailbody = True Then
                         Dim emailarraybody As New Chilkat.StringArray
 
 

@@ -5,17 +5,22 @@
  Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
  Global.System.ComponentModel.ToolboxItem(true),  _
  Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("AccountStoreDataSet"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("DataSet1"),  _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
-Public Class AccountStoreDataSet
+Public Class DataSet1
     Inherits Global.System.Data.DataSet
     
     ''' <summary>
-    ''' Typed handle on the dataset's single table. InitVars re-reads it by the name "Table1"
+    ''' Typed handle on the accounts table. InitVars re-reads it by the name "Table1"
     ''' whenever tables may have changed, so Table1 returns whatever table is registered under that
     ''' name.
     ''' </summary>
     Private tableTable1 As Table1DataTable
+    
+    ''' <summary>
+    ''' Typed handle on the mailbox table, re-read by the name "Table2" in the same way.
+    ''' </summary>
+    Private tableTable2 As Table2DataTable
     
     ''' <summary>
     ''' Backing field for SchemaSerializationMode. It starts as IncludeSchema, so unless a caller
@@ -35,7 +40,7 @@ Public Class AccountStoreDataSet
         Me.BeginInit
         Me.InitClass
         ' The same handler is attached to both collections. It reacts only to removals, and then
-        ' rebinds tableTable1 so the field never keeps pointing at a table the dataset no longer
+        ' rebinds the table fields so neither keeps pointing at a table the dataset no longer
         ' holds.
         Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
         AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
@@ -54,8 +59,8 @@ Public Class AccountStoreDataSet
     Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
         MyBase.New(info, context, false)
         ' In the binary path, tables and rows are already restored by the base constructor.
-        ' InitVars(false) only re-reads tableTable1, because Table1DataTable's own serialization
-        ' constructor has already bound its column fields.
+        ' InitVars(false) only re-reads the table fields, because each typed table's own
+        ' serialization constructor has already bound its column fields.
         If (Me.IsBinarySerialized(info, context) = true) Then
             Me.InitVars(false)
             Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
@@ -71,11 +76,14 @@ Public Class AccountStoreDataSet
         If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
-            ' Wrapping "Table1" in the typed class copies only table-level settings such as name,
-            ' prefix and capacity. The columns come from the Merge below, and a payload without
-            ' "Table1" simply adds no typed table.
+            ' Wrapping "Table1" (and "Table2") in the typed class copies only table-level settings
+            ' such as name, prefix and capacity. The columns come from the Merge below, and a
+            ' payload without such a table simply adds no typed table for it.
             If (Not (ds.Tables("Table1")) Is Nothing) Then
                 MyBase.Tables.Add(New Table1DataTable(ds.Tables("Table1")))
+            End If
+            If (Not (ds.Tables("Table2")) Is Nothing) Then
+                MyBase.Tables.Add(New Table2DataTable(ds.Tables("Table2")))
             End If
             ' Dataset-level settings are copied from the parsed schema before merging, so the
             ' merged result keeps the payload's name, namespace, locale, case rule and constraint
@@ -90,8 +98,8 @@ Public Class AccountStoreDataSet
             ' lacks are created rather than dropped. Passing False for preserveChanges lets the
             ' incoming values win.
             Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
-            ' After the merge, the typed table's column fields are still unset; InitVars binds
-            ' tableTable1 and, through it, every column field to the merged columns.
+            ' After the merge, the typed tables' column fields are still unset; InitVars binds
+            ' the table fields and, through them, every column field to the merged columns.
             Me.InitVars
         Else
             ' Without an included schema, the schema text is applied directly to this instance
@@ -117,6 +125,19 @@ Public Class AccountStoreDataSet
     Public ReadOnly Property Table1() As Table1DataTable
         Get
             Return Me.tableTable1
+        End Get
+    End Property
+    
+    ''' <summary>
+    ''' Typed access to the mailbox table; Nothing when a loaded payload had no "Table2".
+    ''' </summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Table2() As Table2DataTable
+        Get
+            Return Me.tableTable2
         End Get
     End Property
     
@@ -177,14 +198,14 @@ Public Class AccountStoreDataSet
     End Sub
     
     ''' <summary>
-    ''' The base Clone copies structure, not rows, into another AccountStoreDataSet. InitVars then
+    ''' The base Clone copies structure, not rows, into another DataSet1. InitVars then
     ''' binds the clone's typed fields to the clone's own table, and the serialization mode is
     ''' carried over explicitly so the clone serializes the same way.
     ''' </summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Overrides Function Clone() As Global.System.Data.DataSet
-        Dim cln As AccountStoreDataSet = CType(MyBase.Clone,AccountStoreDataSet)
+        Dim cln As DataSet1 = CType(MyBase.Clone,DataSet1)
         cln.InitVars
         cln.SchemaSerializationMode = Me.SchemaSerializationMode
         Return cln
@@ -226,9 +247,12 @@ Public Class AccountStoreDataSet
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
             If (Not (ds.Tables("Table1")) Is Nothing) Then
-                ' Mirrors the serialization constructor: only a table named "Table1" gets the
-                ' typed wrapper, and the merge below brings in its columns and rows.
+                ' Mirrors the serialization constructor: only tables named "Table1" and "Table2"
+                ' get the typed wrapper, and the merge below brings in their columns and rows.
                 MyBase.Tables.Add(New Table1DataTable(ds.Tables("Table1")))
+            End If
+            If (Not (ds.Tables("Table2")) Is Nothing) Then
+                MyBase.Tables.Add(New Table2DataTable(ds.Tables("Table2")))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -286,18 +310,24 @@ Public Class AccountStoreDataSet
                 Me.tableTable1.InitVars
             End If
         End If
+        Me.tableTable2 = CType(MyBase.Tables("Table2"),Table2DataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableTable2) Is Nothing) Then
+                Me.tableTable2.InitVars
+            End If
+        End If
     End Sub
     
     ''' <summary>
-    ''' Sets the dataset's identity and creates its one table. The namespace string becomes the XML
+    ''' Sets the dataset's identity and creates its two tables. The namespace string becomes the XML
     ''' namespace of written data and the target namespace of the schema, so a changed value gives
     ''' files a different namespace from those written before. EnforceConstraints as True makes the
-    ''' AccName key checked on every add and edit.
+    ''' AccName and MailboxName keys checked on every add and edit.
     ''' </summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Private Sub InitClass()
-        Me.DataSetName = "AccountStoreDataSet"
+        Me.DataSetName = "DataSet1"
         Me.Prefix = ""
         Me.Namespace = "http://tempuri.org/AccountStoreDataSet.xsd"
         Me.EnforceConstraints = true
@@ -306,6 +336,8 @@ Public Class AccountStoreDataSet
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
         Me.tableTable1 = New Table1DataTable()
         MyBase.Tables.Add(Me.tableTable1)
+        Me.tableTable2 = New Table2DataTable()
+        MyBase.Tables.Add(Me.tableTable2)
     End Sub
     
     ''' <summary>
@@ -314,6 +346,12 @@ Public Class AccountStoreDataSet
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Private Function ShouldSerializeTable1() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializeTable2() As Boolean
         Return false
     End Function
     
@@ -338,7 +376,7 @@ Public Class AccountStoreDataSet
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Shared Function GetTypedDataSetSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
-        Dim ds As AccountStoreDataSet = New AccountStoreDataSet()
+        Dim ds As DataSet1 = New DataSet1()
         Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
         Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
         Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
@@ -449,6 +487,13 @@ Public Class AccountStoreDataSet
         Private columnCustom2 As Global.System.Data.DataColumn
         
         Private columnCustom3 As Global.System.Data.DataColumn
+        
+        ''' <summary>
+        ''' 1 marks a row shipped with the store (a known provider's settings, found by Get
+        ''' Settings through Custom1); 0, the default, marks a user's account. The account store
+        ''' grid shows only IsSystem=0.
+        ''' </summary>
+        Private columnIsSystem As Global.System.Data.DataColumn
         
         ''' <summary>
         ''' Creates the table under the fixed name "Table1". That name is what InitVars and the
@@ -570,6 +615,14 @@ Public Class AccountStoreDataSet
         Public ReadOnly Property Custom3Column() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCustom3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IsSystemColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIsSystem
             End Get
         End Property
         
@@ -700,11 +753,13 @@ Public Class AccountStoreDataSet
             Me.columnCustom1 = MyBase.Columns("Custom1")
             Me.columnCustom2 = MyBase.Columns("Custom2")
             Me.columnCustom3 = MyBase.Columns("Custom3")
+            Me.columnIsSystem = MyBase.Columns("IsSystem")
         End Sub
         
         ''' <summary>
         ''' Defines the eight string columns in a fixed order, which is the order the positional
-        ''' AddTable1Row overload relies on. It then applies the key and the length limits.
+        ''' AddTable1Row overload relies on, and then the Integer IsSystem column, which that
+        ''' overload leaves at its default of 0. It then applies the key and the length limits.
         ''' </summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -725,6 +780,8 @@ Public Class AccountStoreDataSet
             MyBase.Columns.Add(Me.columnCustom2)
             Me.columnCustom3 = New Global.System.Data.DataColumn("Custom3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCustom3)
+            Me.columnIsSystem = New Global.System.Data.DataColumn("IsSystem", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIsSystem)
             ' Constraint1 makes AccName unique and, through its True argument, the primary key
             ' that FindByAccName searches.
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnAccName}, true))
@@ -743,6 +800,8 @@ Public Class AccountStoreDataSet
             Me.columnCustom1.MaxLength = 50
             Me.columnCustom2.MaxLength = 50
             Me.columnCustom3.MaxLength = 50
+            ' Same default as the store's column, so a row added here counts as a user's account.
+            Me.columnIsSystem.DefaultValue = CType(0,Integer)
         End Sub
         
         ''' <summary>
@@ -848,7 +907,7 @@ Public Class AccountStoreDataSet
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
             Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As AccountStoreDataSet = New AccountStoreDataSet()
+            Dim ds As DataSet1 = New DataSet1()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             any1.Namespace = "http://www.w3.org/2001/XMLSchema"
             ' MinOccurs 0 and MaxOccurs Decimal.MaxValue let the schema part be absent or
@@ -1086,6 +1145,24 @@ Public Class AccountStoreDataSet
         End Property
         
         ''' <summary>
+        ''' The system flag as a number; DBNull raises StrongTypingException like the text columns.
+        ''' </summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IsSystem() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableTable1.IsSystemColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'IsSystem' in table 'Table1' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTable1.IsSystemColumn) = value
+            End Set
+        End Property
+        
+        ''' <summary>
         ''' Tests the column for DBNull without casting, so it can be called before the AccPass
         ''' getter to avoid its exception.
         ''' </summary>
@@ -1253,6 +1330,159 @@ Public Class AccountStoreDataSet
             Get
                 Return Me.eventAction
             End Get
+        End Property
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    ''' <remarks>
+    ''' The mailbox names offered by the mailbox filter lists; only what binding and filling need.
+    ''' </remarks>
+    <Global.System.Serializable()>  _
+    Public Class Table2DataTable
+        Inherits Global.System.Data.DataTable
+        
+        Private columnMailboxName As Global.System.Data.DataColumn
+        
+        ''' <summary>
+        ''' Creates the table under the fixed name "Table2", the name the lists' binding source
+        ''' uses as its DataMember.
+        ''' </summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "Table2"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        ''' <summary>
+        ''' Copies a plain table's settings, as Table1DataTable's matching constructor does.
+        ''' </summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MailboxNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMailboxName
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As Table2Row
+            Get
+                Return CType(Me.Rows(index),Table2Row)
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As Table2DataTable = CType(MyBase.Clone,Table2DataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New Table2DataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnMailboxName = MyBase.Columns("MailboxName")
+        End Sub
+        
+        ''' <summary>
+        ''' One string column, the key: a mailbox name can be listed once only, compared as the
+        ''' dataset compares text (not case-sensitive by default).
+        ''' </summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnMailboxName = New Global.System.Data.DataColumn("MailboxName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMailboxName)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnMailboxName}, true))
+            Me.columnMailboxName.AllowDBNull = false
+            Me.columnMailboxName.Unique = true
+            Me.columnMailboxName.MaxLength = 100
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New Table2Row(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(Table2Row)
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class Table2Row
+        Inherits Global.System.Data.DataRow
+        
+        Private tableTable2 As Table2DataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableTable2 = CType(Me.Table,Table2DataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property MailboxName() As String
+            Get
+                Return CType(Me(Me.tableTable2.MailboxNameColumn),String)
+            End Get
+            Set
+                Me(Me.tableTable2.MailboxNameColumn) = value
+            End Set
         End Property
     End Class
 End Class
