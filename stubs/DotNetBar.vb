@@ -1,7 +1,8 @@
 ' Stand-in for DevComponents DotNetBar (commercial, not served): the controls that src/ and Form1 use, each a
 ' subclass of the Windows Forms control it resembles so that it really works. Looks (Style, BackgroundStyle,
-' ColorTable, Shape, Symbol, colours, corner types ...) are plain properties that change nothing; text markup
-' such as "<b>" shows as it is. Written from the callers: only the types and members they use.
+' ColorTable, Shape, Symbol, colours, corner types ...) are plain properties that change nothing. Text markup
+' such as "<b>" is dropped from the text of labels, buttons and check boxes, which show it plain.
+' Written from the callers: only the types and members they use.
 
 Namespace DevComponents.DotNetBar
 
@@ -150,6 +151,15 @@ Namespace DevComponents.DotNetBar
         Public Property Shortcut As eShortcut
     End Class
 
+    ''' <summary>Drops DotNetBar text markup (tags such as b, i, u, font, div, span, a); br becomes a line break.</summary>
+    Friend Module Markup
+        Function Plain(text As String) As String
+            If String.IsNullOrEmpty(text) Then Return text
+            Dim breaks = System.Text.RegularExpressions.Regex.Replace(text, "<br\s*/?>", Environment.NewLine, System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Return System.Text.RegularExpressions.Regex.Replace(breaks, "</?(b|i|u|s|font|div|span|a|expand)\b[^>]*>", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+        End Function
+    End Module
+
     ''' <summary>Every dialog's base form.</summary>
     Public Class Office2007Form
         Inherits Form
@@ -167,6 +177,16 @@ Namespace DevComponents.DotNetBar
         Public Property Symbol As String = ""
         Public Property SymbolSize As Single
 
+        ''' <summary>Text markup (b, i, font, br ...) is dropped: the text shows plain.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = Markup.Plain(value)
+            End Set
+        End Property
+
         ''' <summary>Shown when the mouse rests on the button.</summary>
         Public Property Tooltip As String
             Get
@@ -179,6 +199,16 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
+        ''' <summary>Mono draws no text on a button whose text is taller than its height less 8 pixels (as on the
+        ''' dialogs scaled down to this machine's fonts): such a text is drawn here.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If String.IsNullOrEmpty(Text) OrElse TextRenderer.MeasureText(Text, Font).Height <= ClientSize.Height - 8 Then Return
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPadding Or
+                                  TextFormatFlags.SingleLine Or TextFormatFlags.EndEllipsis)
+        End Sub
+
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing AndAlso tip IsNot Nothing Then tip.Dispose()
             MyBase.Dispose(disposing)
@@ -190,6 +220,16 @@ Namespace DevComponents.DotNetBar
 
         Public Property BackgroundStyle As New ElementStyle
         Public Property WordWrap As Boolean
+
+        ''' <summary>Text markup (b, i, font, br ...) is dropped: the text shows plain.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = Markup.Plain(value)
+            End Set
+        End Property
 
         Public Property PaddingLeft As Integer
             Get
@@ -601,14 +641,26 @@ Namespace DevComponents.DotNetBar.Controls
         Inherits Label
 
         Public Property BackgroundStyle As New ElementStyle
+
+        ''' <summary>Text markup (b, i, font, br ...) is dropped: the text shows plain.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = Markup.Plain(value)
+            End Set
+        End Property
     End Class
 
-    ''' <summary>A text box; ButtonCustom, when Visible, is a small button at its right end raising
-    ''' ButtonCustomClick.</summary>
+    ''' <summary>A text box; ButtonCustom, when Visible, is a small button over the right end of the box raising
+    ''' ButtonCustomClick. (The button is the box's sibling, kept on top of it: Mono paints a text box over its
+    ''' own child controls.)</summary>
     Public Class TextBoxX
         Inherits TextBox
 
         Private ReadOnly customButton As Button
+        Private shown As Boolean = True
 
         Public Property Border As New ElementStyle
         Public Property WatermarkText As String = ""
@@ -617,13 +669,50 @@ Namespace DevComponents.DotNetBar.Controls
         Public Event ButtonCustomClick As EventHandler
 
         Public Sub New()
-            customButton = New Button With {.Dock = DockStyle.Right, .Width = 22, .Visible = False, .TabStop = False, .Cursor = Cursors.Default}
+            customButton = New ButtonX With {.Visible = False, .TabStop = False, .Cursor = Cursors.Default}
             AddHandler customButton.Click, Sub() RaiseEvent ButtonCustomClick(Me, EventArgs.Empty)
-            Controls.Add(customButton)
-            ButtonCustom = New InputButtonSettings(Sub()
-                                                       customButton.Text = ButtonCustom.Text
-                                                       customButton.Visible = ButtonCustom.Visible
-                                                   End Sub)
+            ButtonCustom = New InputButtonSettings(AddressOf PlaceButton)
+        End Sub
+
+        Private Sub PlaceButton()
+            If customButton.Parent IsNot Parent Then
+                customButton.Parent?.Controls.Remove(customButton)
+                Parent?.Controls.Add(customButton)
+            End If
+            Dim side = Math.Max(Height - 4, 8)
+            customButton.Bounds = New Rectangle(Right - side - 2, Top + 2, side, side)
+            customButton.Text = ButtonCustom.Text
+            customButton.Visible = ButtonCustom.Visible AndAlso shown
+            If customButton.Parent IsNot Nothing Then customButton.BringToFront()
+        End Sub
+
+        Protected Overrides Sub SetVisibleCore(value As Boolean)
+            shown = value
+            MyBase.SetVisibleCore(value)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub OnLocationChanged(e As EventArgs)
+            MyBase.OnLocationChanged(e)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                customButton.Parent?.Controls.Remove(customButton)
+                customButton.Dispose()
+            End If
+            MyBase.Dispose(disposing)
         End Sub
     End Class
 
@@ -635,6 +724,16 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property BackgroundStyle As New ElementStyle
         Public Property CheckBoxStyle As eCheckBoxStyle
         Public Property CheckValue As Object
+
+        ''' <summary>Text markup (b, i, font, br ...) is dropped: the text shows plain.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = Markup.Plain(value)
+            End Set
+        End Property
         Public Property Style As eDotNetBarStyle
 
         Public Property TextColor As Color
