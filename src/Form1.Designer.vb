@@ -78,7 +78,7 @@ Partial Class Form1
         Me.RibbonControl1.Controls.Add(Me.RibbonPanel2)
         Me.RibbonControl1.Controls.Add(Me.RibbonPanel3)
         Me.RibbonControl1.Dock = System.Windows.Forms.DockStyle.Top
-        Me.RibbonControl1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.RibbonTabItem1, Me.RibbonTabItem2, Me.RibbonTabItem3})
+        Me.RibbonControl1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.Office2007StartButton1, Me.RibbonTabItem1, Me.RibbonTabItem2, Me.RibbonTabItem3})
         Me.RibbonControl1.Location = New System.Drawing.Point(0, 0)
         Me.RibbonControl1.Name = "RibbonControl1"
         Me.RibbonControl1.Size = New System.Drawing.Size(900, 130)
@@ -346,7 +346,6 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(900, 570)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.RibbonControl1)
-        Me.Controls.Add(Me.Office2007StartButton1)
         Me.Name = "Form1"
         Me.Text = "Email Address Extractor"
         Me.RibbonControl1.ResumeLayout(False)
