@@ -722,6 +722,15 @@ Namespace DevComponents.DotNetBar.Controls
 
     Public Class DataGridViewX
         Inherits DataGridView
+
+        ''' <summary>An empty cell shows its column's NullValue (the account store's link column shows "Add This",
+        ''' the text the user clicks); Mono's inherited cell style leaves that value out.</summary>
+        Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            If e.ColumnIndex < 0 OrElse Not (e.Value Is Nothing OrElse TypeOf e.Value Is DBNull) Then Exit Sub
+            Dim shown As String = TryCast(Columns(e.ColumnIndex).DefaultCellStyle.NullValue, String)
+            If Not String.IsNullOrEmpty(shown) Then e.Value = shown
+        End Sub
     End Class
 
     Public Class ListViewEx
