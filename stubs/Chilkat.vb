@@ -181,6 +181,10 @@ Namespace Chilkat
                     client.Connect(MailHost, MailPort, options, limit.Token)
                 End Using
                 client.Timeout = Milliseconds(ReadTimeout)
+                ' One login attempt per session (USER/PASS): MailKit would otherwise try each SASL
+                ' mechanism the server offers and then USER/PASS, so a wrong password failed three
+                ' times over, each time with the server's failure delay, which grows per failure.
+                client.AuthenticationMechanisms.Clear()
                 client.Authenticate(If(PopUsername, ""), If(PopPassword, ""))
                 Return client
             Catch
