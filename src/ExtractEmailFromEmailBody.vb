@@ -2,7 +2,7 @@
 ''' Finds the e-mail addresses written in a message body.
 ''' </summary>
 Module ExtractEmailFromEmailBody
-    Private emailpattern As New Text.RegularExpressions.Regex("[A-Za-z0-9._%+-]+@[A-Za-z0-9.-]+\.[A-Za-z]{2,}")
+    Private emailpattern As New Text.RegularExpressions.Regex("(?<![A-Za-z0-9._%+-])[A-Za-z0-9._%+-]+@[A-Za-z0-9.-]+\.[A-Za-z]{2,}")
 
     ''' <summary>
     ''' Each address found in the text, once, in the order it first appears.

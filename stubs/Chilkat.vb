@@ -1,6 +1,5 @@
 ' Stand-in for the commercial Chilkat mail component (namespace Chilkat), which cannot be had here.
-' Only the members that src/ calls (GetEmailFromAccountPOP, GetCount), plus the attachment members
-' of Email (NumAttachments, GetAttachmentFilename, SaveAllAttachments), written from the callers.
+' Only the members that src/ calls (GetEmailFromAccountPOP, GetCount), written from the callers.
 ' The POP3 work is handed to MailKit's Pop3Client, the messages to MimeKit.
 ' Each MailMan call opens its own POP3 session (connect, log in, work, log out), so no session is
 ' left open between calls: some servers lock the mailbox while a session is open.
@@ -365,17 +364,9 @@ Namespace Chilkat
             Return If(_cc(index).Name, "")
         End Function
 
-        ''' <summary>Attachments of a full message (GetFullEmail); 0 for a header.</summary>
-        Public ReadOnly Property NumAttachments As Integer
-            Get
-                Return _attachments.Count
-            End Get
-        End Property
-
         ''' <summary>The file name an attachment is saved under (folders removed, characters a
-        ''' file name cannot hold replaced), or Nothing outside the range.</summary>
-        Public Function GetAttachmentFilename(ByVal index As Integer) As String
-            If index < 0 OrElse index >= _attachments.Count Then Return Nothing
+        ''' file name cannot hold replaced).</summary>
+        Private Function GetAttachmentFilename(ByVal index As Integer) As String
             Dim entity As MimeKit.MimeEntity = _attachments(index)
             Dim name As String = Nothing
             If TypeOf entity Is MimeKit.MimePart Then
