@@ -171,9 +171,9 @@ Public Class GetEmailFromAccountPOP
 
                         Dim indexbody As Integer
                         For indexbody = 0 To emailarraybody.Count - 1
-                            ' The extracted string takes the place of the address and name fields
-                            ' of header records.
-                            emailtowrite = emailarraybody.GetString(indexbody) & "," & eml.Subject & "," & popusername & "," & "Inbox"
+                            ' An address found in the body has no display name, so its name field
+                            ' is empty and the record keeps the header records' five fields.
+                            emailtowrite = emailarraybody.GetString(indexbody) & "," & "," & eml.Subject & "," & popusername & "," & "Inbox"
                             emailarray.Append(emailtowrite)
                         Next
                     End If

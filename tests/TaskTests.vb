@@ -122,9 +122,12 @@ Write to joe@example.net or sam@example.org, not JOE@example.net again.
 ")
         Dim a As ListViewItem = Queue(Alice, "alicepass")
         StartTask(True)
-        Dim addresses As List(Of String) = Results().Select(Function(r) r.Split("|"c)(0)).ToList()
-        addresses.Sort(StringComparer.Ordinal)
-        Assert.Equal({"alice@example.test", "ann@example.org", "joe@example.net", "sam@example.org"}, addresses)
+        Dim rows As List(Of String) = Results()
+        rows.Sort(StringComparer.Ordinal)
+        Assert.Equal({"alice@example.test||Lists|alice@example.test|Inbox",
+                      "ann@example.org||Lists|alice@example.test|Inbox",
+                      "joe@example.net||Lists|alice@example.test|Inbox",
+                      "sam@example.org||Lists|alice@example.test|Inbox"}, rows)
         ' The reading progress shown meanwhile gives way to the account's notice at its end.
         Assert.Equal("alice@example.test: 1 email(s) found in Inbox", Cell(a, 5))
     End Sub
