@@ -36,12 +36,6 @@ Namespace System.Management
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return byName.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As Collections.IEnumerator Implements Collections.IEnumerable.GetEnumerator
             Return byName.Values.GetEnumerator()
         End Function
@@ -59,12 +53,6 @@ Namespace System.Management
         Friend Sub New(objects As List(Of ManagementObject))
             Me.objects = objects
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return objects.Count
-            End Get
-        End Property
 
         Public Function GetEnumerator() As Collections.IEnumerator Implements Collections.IEnumerable.GetEnumerator
             Return objects.GetEnumerator()

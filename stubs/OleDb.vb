@@ -59,9 +59,6 @@ Namespace JetOleDb
         Private connString As String = ""
         Friend Inner As Mono.Data.Sqlite.SqliteConnection
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal connectionString As String)
             Me.connString = connectionString
         End Sub
@@ -160,34 +157,12 @@ Namespace JetOleDb
             Return p
         End Function
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Me.Items.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As OleDbParameter
-            Get
-                Return Me.Items(index)
-            End Get
-        End Property
-
-        Public Sub Clear()
-            Me.Items.Clear()
-        End Sub
     End Class
 
     Public Class OleDbCommand
         Implements IDisposable
 
         Private ReadOnly params As New OleDbParameterCollection
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal cmdText As String)
-            Me.CommandText = cmdText
-        End Sub
 
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             Me.CommandText = cmdText
@@ -212,20 +187,6 @@ Namespace JetOleDb
                     Throw OleDbException.FromSqlite(ex)
                 End Try
             End Using
-        End Function
-
-        Public Function ExecuteScalar() As Object
-            Using cmd As Mono.Data.Sqlite.SqliteCommand = Me.Build()
-                Try
-                    Return cmd.ExecuteScalar()
-                Catch ex As Mono.Data.Sqlite.SqliteException
-                    Throw OleDbException.FromSqlite(ex)
-                End Try
-            End Using
-        End Function
-
-        Public Function ExecuteReader() As OleDbDataReader
-            Return Me.ExecuteReader(System.Data.CommandBehavior.Default)
         End Function
 
         ''' <summary>
@@ -317,12 +278,6 @@ Namespace JetOleDb
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(ByVal name As String) As Object
-            Get
-                Return Me.reader(name)
-            End Get
-        End Property
-
         Public Sub Close()
             If Not Me.reader.IsClosed Then
                 Me.reader.Close()
@@ -344,9 +299,6 @@ Namespace JetOleDb
     ''' </summary>
     Public Class OleDbDataAdapter
         Implements IDisposable
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal selectCommand As OleDbCommand)
             Me.SelectCommand = selectCommand
