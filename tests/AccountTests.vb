@@ -29,24 +29,10 @@ Public Class AccountTests
             End Sub)
     End Sub
 
-    Private busy As Boolean
-
     ''' <summary>Clicks the button as an action of its own, which may open modal boxes.</summary>
     Private Sub Press(ByVal button As Button)
-        busy = True
-        Post(Sub()
-                 button.PerformClick()
-                 busy = False
-             End Sub)
+        Post(Sub() button.PerformClick())
     End Sub
-
-    ''' <summary>Answers the message box, then waits until the pressed button's action ends or shows another box.</summary>
-    Private Function Said(Optional ByVal reply As String = "OK") As String
-        Dim box As Form = WaitForm(Function(f) f.GetType().Name = "MessageBoxForm")
-        Dim message As String = Answer(reply)
-        WaitUntil(Function() Not busy OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f IsNot box AndAlso f.Visible AndAlso f.GetType().Name = "MessageBoxForm"))
-        Return message
-    End Function
 
     Private Function OpenAdd() As AddAccount
         Post(Sub() main.ButtonItem28.PerformClick())
@@ -103,7 +89,7 @@ Public Class AccountTests
                                       change()
                                   End Sub)
                               Press(c("ButtonX2"))
-                              Return Said()
+                              Return Answer()
                           End Function).ToArray()
     End Function
 
@@ -124,7 +110,7 @@ Public Class AccountTests
                 add.ListBox1.SetSelected(1, True)
             End Sub)
         Press(add.ButtonX2)
-        Assert.Equal("Account successfully added.", Said())
+        Assert.Equal("Account successfully added.", Answer())
         Assert.Equal(annRow, QueueRow(0))
         Dim row As DataSet1.Table1Row = Stored("ann@example.org")
         Assert.Equal({secret, "pop.example.org", "995", "True", "example.org", "POP", "Inbox|Sent"}, {row.AccPass, row.Popserver, row.Popport, row.EnableSSL, row.Custom1, row.Custom2, row.Custom3})
@@ -137,8 +123,8 @@ Public Class AccountTests
                 add.TextBoxX3.Text = "mail.example.org"
             End Sub)
         Press(add.ButtonX2)
-        Assert.StartsWith("The value is already in the account store", Said())
-        Said()
+        Assert.StartsWith("The value is already in the account store", Answer())
+        Answer()
         Assert.Equal("All", QueueRow(1)(8))
         Assert.Equal("pop.example.org", Stored("ann@example.org").Popserver)
     End Sub
@@ -157,7 +143,7 @@ Public Class AccountTests
         Dim add As AddAccount = OpenAdd()
         Run(Sub() main.TabControl1.SelectedTab = main.TabItem1)
         Run(Sub() add.ButtonX1.PerformClick())
-        Assert.False(Run(Function() add.Visible))
+        WaitUntil(Function() Not add.Visible)
         Assert.Same(Run(Function() main.TabItem2), Run(Function() main.TabControl1.SelectedTab))
     End Sub
 
@@ -167,17 +153,17 @@ Public Class AccountTests
         Dim settings As Func(Of Object()) = Function() {add.TextBoxX3.Text, add.IntegerInput1.Value, add.CheckBoxX1.Checked, add.ComboBoxEx1.SelectedIndex}
         Run(Sub() add.Textboxx1.Text = "joe@gmail.com")
         Press(add.ButtonX3)
-        Assert.Equal("Settings loaded.", Said())
+        Assert.Equal("Settings loaded.", Answer())
         Assert.Equal(New Object() {"pop.gmail.com", 995, True, 1}, Run(settings))
 
         Run(Sub() add.Textboxx1.Text = "joe@example.org")
         Press(add.ButtonX3)
-        Assert.StartsWith("Settings for this domain is not available.", Said())
+        Assert.StartsWith("Settings for this domain is not available.", Answer())
         Assert.Equal(New Object() {"imap.example.org", 143, False, 0}, Run(settings))
 
         Run(Sub() add.Textboxx1.Text = "joe@example")
         Press(add.ButtonX3)
-        Assert.Equal("You entered an invalid email ID. Please enter a correct email ID and then try again.", Said())
+        Assert.Equal("You entered an invalid email ID. Please enter a correct email ID and then try again.", Answer())
     End Sub
 
     <Fact>
@@ -190,12 +176,11 @@ Public Class AccountTests
 
         Press(add.ButtonX4)
         AnswerInput("Work")
-        WaitUntil(Function() Not busy)
         Assert.Equal(13, Run(Function() add.ListBox1.Items.Count))
         Assert.Equal("Work", StoredFolders()(12))
         Press(add.ButtonX4)
         AnswerInput("Inbox")
-        Assert.StartsWith("The value is already in the account store", Said())
+        Assert.StartsWith("The value is already in the account store", Answer())
 
         For Each reply As String In {"No", "Yes"}
             Run(Sub()
@@ -204,7 +189,7 @@ Public Class AccountTests
                     add.ListBox1.SetSelected(12, True)
                 End Sub)
             Press(add.ButtonX5)
-            Assert.Equal("The selected mailbox will be deleted. Continue?", Said(reply))
+            Assert.Equal("The selected mailbox will be deleted. Continue?", Answer(reply))
             Assert.Equal(If(reply = "No", 13, 12), StoredFolders().Length)
         Next
         Assert.Equal(12, Run(Function() add.ListBox1.Items.Count))
@@ -233,8 +218,8 @@ Public Class AccountTests
                 edit.ListBox1.SetSelected(2, True)
             End Sub)
         Press(edit.ButtonX2)
-        Assert.Equal("Account successfully updated.", Said())
-        Assert.False(Run(Function() edit.Visible))
+        Assert.Equal("Account successfully updated.", Answer())
+        WaitUntil(Function() Not edit.Visible)
         Dim newpass As String = Crypto.Encrypt("newpass", "astgd")
         Assert.Equal({"ann@example.org", "mail.example.org", "143", newpass, "False", "N/A", "N/A", "IMAP", "Drafts"}, QueueRow(1))
         Assert.Equal(bob, QueueRow(0))
@@ -276,7 +261,7 @@ Public Class AccountTests
 
         ' The link cell of the first row queues that account.
         Post(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.DataGridViewX1, {New DataGridViewCellEventArgs(0, 0)}))
-        Assert.Equal("Successfully added for extraction.", Said())
+        Assert.Equal("Successfully added for extraction.", Answer())
         Assert.Equal(annRow, QueueRow(0))
 
         Run(Sub() Click(st, "X"))

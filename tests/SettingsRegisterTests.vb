@@ -20,9 +20,7 @@ Public Class SettingsRegisterTests
     Private Function Press(ByVal button As Button, Optional ByVal seconds As Integer = 30) As String
         Post(Sub() button.PerformClick())
         WaitForm(Function(f) f.GetType().Name = "MessageBoxForm", seconds)
-        Dim message As String = Answer()
-        Run(Sub() button.Refresh()) ' waits until the handler has run on after the box
-        Return message
+        Return Answer()
     End Function
 
     ''' <summary>Stands for a restart: the program saves My.Settings on exit, the next start reads them.</summary>

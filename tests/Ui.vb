@@ -33,9 +33,20 @@ Public Module Ui
         host.Invoke(a)
     End Sub
 
+    ''' <summary>The action Post started last: a dialog being answered belongs to it.</summary>
+    Private lastpost As Runtime.CompilerServices.StrongBox(Of Boolean)
+
     Public Sub Post(ByVal a As Action)
         Start()
-        host.BeginInvoke(a)
+        Dim done As New Runtime.CompilerServices.StrongBox(Of Boolean)(False)
+        lastpost = done
+        host.BeginInvoke(Sub()
+                             Try
+                                 a()
+                             Finally
+                                 done.Value = True
+                             End Try
+                         End Sub)
     End Sub
 
     ''' <summary>The main window, the program's own default instance.</summary>
@@ -68,19 +79,40 @@ Public Module Ui
         Return CType(WaitForm(Function(f) TypeOf f Is T), T)
     End Function
 
-    ''' <summary>Answers the open message box with the button of that text and returns its message.</summary>
+    ''' <summary>
+    ''' Answers the open message box with the button of that text and returns its message, once the
+    ''' action that showed it has carried on (to its end, or to the next dialog it opens).
+    ''' </summary>
     Public Function Answer(Optional ByVal button As String = "OK") As String
         Dim box As Form = WaitForm(Function(f) f.GetType().Name = "MessageBoxForm")
-        Return Run(Function()
-                       Dim message As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
-                       Click(box, button)
-                       Return message
-                   End Function)
+        Dim before As Form() = OpenNow()
+        Dim message As String = Run(Function()
+                                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                                        Click(box, button)
+                                        Return text
+                                    End Function)
+        Settle(before)
+        Return message
+    End Function
+
+    ''' <summary>
+    ''' Waits until the posted action that showed the dialog just answered has carried on: to its end,
+    ''' or to a dialog that was not open before the answer.
+    ''' </summary>
+    Private Sub Settle(ByVal before As Form())
+        Dim action As Runtime.CompilerServices.StrongBox(Of Boolean) = lastpost
+        If action Is Nothing Then Exit Sub
+        WaitUntil(Function() action.Value OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Visible AndAlso Not before.Contains(f)))
+    End Sub
+
+    Private Function OpenNow() As Form()
+        Return Run(Function() Application.OpenForms.Cast(Of Form)().ToArray())
     End Function
 
     ''' <summary>Types into the open input box and presses OK, or Cancel when text is Nothing.</summary>
     Public Sub AnswerInput(ByVal text As String)
         Dim box As Form = WaitForm(Function(f) f.GetType() Is GetType(Form) AndAlso f.Controls.OfType(Of TextBox)().Any())
+        Dim before As Form() = OpenNow()
         Run(Sub()
                 If text Is Nothing Then
                     Click(box, "Cancel")
@@ -89,6 +121,7 @@ Public Module Ui
                     Click(box, "OK")
                 End If
             End Sub)
+        Settle(before)
     End Sub
 
     ''' <summary>Types the path into the open save dialog and presses Save.</summary>
