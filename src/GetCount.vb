@@ -8,10 +8,11 @@ Public Class GetCount
     Public Function Returncount(ByVal maildetail As String) As Long
         Try
         
-        ' Field order: 0 user, 1 host, 3 password, 4 Boolean text; field 2 is skipped.
+        ' Field order: 0 user, 1 host, 2 port, 3 password, 4 Boolean text.
         Dim mailarray As String() = maildetail.Split(","c)
             Dim username As String = mailarray(0)
             Dim containingmailhost As String = mailarray(1)
+            Dim port As String = mailarray(2)
             Dim password As String = mailarray(3)
             Dim ssl As Boolean = CBool(mailarray(4))
 
@@ -23,6 +24,8 @@ Public Class GetCount
             mymailMan.MailHost = containingmailhost
             mymailMan.PopUsername = username
             mymailMan.PopPassword = password
+            mymailMan.MailPort = port
+            mymailMan.PopSsl = ssl
             Dim cnt As Long = mymailMan.GetMailboxCount
             Return cnt
         Catch ex As Exception

@@ -8,6 +8,8 @@ Public Class TaskTests
     Private Const Alice As String = "alice@example.test"
     Private Const Bob As String = "bob@example.test"
     Private Const Carol As String = "carol@example.test"
+    ''' <summary>Served on port 1110 only (.ci/dovecot).</summary>
+    Private Const Dave As String = "dave@example.test"
     Private ReadOnly main As Form1
 
     Public Sub New()
@@ -45,8 +47,8 @@ Public Class TaskTests
 
     ''' <summary>Queues an account as AddAccount does: name, server, port, encrypted password, SSL,
     ''' status, total, type, folders.</summary>
-    Private Function Queue(ByVal user As String, ByVal pass As String) As ListViewItem
-        Return Run(Function() main.ListViewEx2.Items.Add(New ListViewItem({user, "127.0.0.1", "110", Crypto.Encrypt(pass, "astgd"), "False", "N/A", "N/A", "POP", "All"})))
+    Private Function Queue(ByVal user As String, ByVal pass As String, Optional ByVal port As String = "110") As ListViewItem
+        Return Run(Function() main.ListViewEx2.Items.Add(New ListViewItem({user, "127.0.0.1", port, Crypto.Encrypt(pass, "astgd"), "False", "N/A", "N/A", "POP", "All"})))
     End Function
 
     ''' <summary>Start Task, choose the options, Proceed.</summary>
@@ -93,8 +95,16 @@ Subject: Ping
 
 see sam@example.org
 ")
+        Mailbox(Dave, "From: gus@example.org
+To: dave@example.test
+Subject: Port
+
+x
+")
         Dim a As ListViewItem = Queue(Alice, "alicepass")
         Dim b As ListViewItem = Queue(Bob, "bobpass")
+        ' Total, too, is counted on the account's own port.
+        Dim d As ListViewItem = Queue(Dave, "davepass", "1110")
         StartTask(False)
         Dim rows As List(Of String) = Results()
         rows.Sort(StringComparer.Ordinal)
@@ -104,12 +114,15 @@ see sam@example.org
                       "bob@example.test||Ping|bob@example.test|Inbox",
                       "carl@example.net|Carl|Hello|alice@example.test|Inbox",
                       "dan@example.com||Plans|alice@example.test|Inbox",
+                      "dave@example.test||Port|dave@example.test|Inbox",
                       "eve@example.com|Eve|Plans|alice@example.test|Inbox",
-                      "fay@example.org|Fay|Ping|bob@example.test|Inbox"}, rows)
+                      "fay@example.org|Fay|Ping|bob@example.test|Inbox",
+                      "gus@example.org||Port|dave@example.test|Inbox"}, rows)
         Assert.Equal("2", Cell(a, 6))
         Assert.Equal("alice@example.test: 2 email(s) found in Inbox", Cell(a, 5))
         Assert.Equal("1", Cell(b, 6))
         Assert.Equal("bob@example.test: 1 email(s) found in Inbox", Cell(b, 5))
+        Assert.Equal("1", Cell(d, 6))
     End Sub
 
     <Fact>
