@@ -151,12 +151,12 @@ Namespace DevComponents.DotNetBar
         Public Property Shortcut As eShortcut
     End Class
 
-    ''' <summary>Drops DotNetBar text markup (tags such as b, i, u, font, div, span, a); br becomes a line break.</summary>
+    ''' <summary>Drops DotNetBar text markup (tags such as p, b, i, u, font, div, span, a); br becomes a line break.</summary>
     Friend Module Markup
         Function Plain(text As String) As String
             If String.IsNullOrEmpty(text) Then Return text
             Dim breaks = System.Text.RegularExpressions.Regex.Replace(text, "<br\s*/?>", Environment.NewLine, System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-            Return System.Text.RegularExpressions.Regex.Replace(breaks, "</?(b|i|u|s|font|div|span|a|expand)\b[^>]*>", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Return System.Text.RegularExpressions.Regex.Replace(breaks, "</?(p|b|i|u|s|font|div|span|a|expand)\b[^>]*>", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
         End Function
     End Module
 
