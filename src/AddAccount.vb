@@ -9,6 +9,12 @@ Public Class AddAccount
     End Sub
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+        ' The account store keeps the part after "@" as the account's domain.
+        If (Not Me.Textboxx1.Text.Contains("@")) Then
+            MsgBox("You entered an invalid email ID. Please enter a correct email ID and then try again.")
+            Exit Sub
+        End If
+
         If (IntegerInput1.Value > 0) Then
 
         Else
@@ -89,7 +95,11 @@ Public Class AddAccount
 
             Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add(selectedfolders)
         End If
-        Insertaccountstore(Me.Textboxx1.Text, encryptedpasswords, Me.TextBoxX3.Text, Me.IntegerInput1.Value.ToString, Me.CheckBoxX1.Checked.ToString, Me.ComboBoxEx1.Items(Me.ComboBoxEx1.SelectedIndex).ToString, selectedfolders)
+        If (Not Insertaccountstore(Me.Textboxx1.Text, encryptedpasswords, Me.TextBoxX3.Text, Me.IntegerInput1.Value.ToString, Me.CheckBoxX1.Checked.ToString, Me.ComboBoxEx1.Items(Me.ComboBoxEx1.SelectedIndex).ToString, selectedfolders)) Then
+            ' The store refused the account, so the queue does not keep it either.
+            Form1.ListViewEx2.Items.RemoveAt(itemcount)
+            Exit Sub
+        End If
         MsgBox("Account successfully added.")
         Me.Textboxx1.Text = ""
         Me.TextBoxX2.Text = ""
@@ -100,13 +110,15 @@ Public Class AddAccount
         Me.SwitchButton1.Value = False
     End Sub
 
-    Public Sub Insertaccountstore(ByVal accountname As String, ByVal poppassword As String, ByVal popserver As String, ByVal popport As String, ByVal popssl As String, ByVal acctype As String, ByVal folders As String, Optional ByVal optionalmsg As Boolean = True)
+    ''' <summary>Stores the account; True when it was stored.</summary>
+    Public Function Insertaccountstore(ByVal accountname As String, ByVal poppassword As String, ByVal popserver As String, ByVal popport As String, ByVal popssl As String, ByVal acctype As String, ByVal folders As String, Optional ByVal optionalmsg As Boolean = True) As Boolean
         Try
             Dim constring As String = My.Settings.AccountStoreConnectionString
             Dim conn As New OleDb.OleDbConnection(constring)
             conn.Open()
             ' Index 1 is the text after the first "@", so "a@b@c" gives "b"; a name with no "@"
-            ' throws IndexOutOfRangeException, which this Catch does not handle.
+            ' throws IndexOutOfRangeException, which this Catch does not handle (ButtonX2_Click
+            ' refuses such a name).
             Dim domain As String = (accountname.Split(CChar("@"))(1))
             ' OLE DB binds "?" by position, so the AddWithValue calls must stay in this column
             ' order; the names given to them are not used for matching.
@@ -126,15 +138,16 @@ Public Class AddAccount
             conn = Nothing
             cmd.Dispose()
             cmd = Nothing
-
+            Return True
         Catch ex As OleDb.OleDbException
             ' Passing False lets a caller insert several accounts without a message box for each
             ' failure.
             If (optionalmsg = True) Then
                 MsgBox(ex.Message)
             End If
+            Return False
         End Try
-    End Sub
+    End Function
     Private Sub AddAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Table2TableAdapter.Fill(Me.DataSet1.Table2)
 

@@ -116,16 +116,21 @@ Public Class AccountTests
         Assert.Equal({secret, "pop.example.org", "995", "True", "example.org", "POP", "Inbox|Sent"}, {row.AccPass, row.Popserver, row.Popport, row.EnableSSL, row.Custom1, row.Custom2, row.Custom3})
         Assert.Equal({"", "", "", "False", "False"}, Run(Function() {add.Textboxx1.Text, add.TextBoxX2.Text, add.TextBoxX3.Text, add.CheckBoxX1.Checked.ToString, add.SwitchButton1.Value.ToString}))
 
-        ' The same name again, filter off: it shows "All" in the queue, and the store refuses it.
-        Run(Sub()
-                add.Textboxx1.Text = "ann@example.org"
-                add.TextBoxX2.Text = "other"
-                add.TextBoxX3.Text = "mail.example.org"
-            End Sub)
-        Press(add.ButtonX2)
-        Assert.StartsWith("The value is already in the account store", Answer())
-        Answer()
+        Dim addnamed As Func(Of String, String) = Function(name)
+                                                     Run(Sub()
+                                                             add.Textboxx1.Text = name
+                                                             add.TextBoxX2.Text = "other"
+                                                             add.TextBoxX3.Text = "mail.example.org"
+                                                         End Sub)
+                                                     Press(add.ButtonX2)
+                                                     Return Answer()
+                                                 End Function
+        ' Filter off: the queue shows "All".
+        Assert.Equal("Account successfully added.", addnamed("joe@example.org"))
         Assert.Equal("All", QueueRow(1)(8))
+        ' The same name again: the store refuses it, so it is not queued and no success is shown.
+        Assert.StartsWith("The value is already in the account store", addnamed("ann@example.org"))
+        Assert.Equal(2, Run(Function() main.ListViewEx2.Items.Count))
         Assert.Equal("pop.example.org", Stored("ann@example.org").Popserver)
     End Sub
 
@@ -134,6 +139,13 @@ Public Class AccountTests
         Dim add As AddAccount = OpenAdd()
         Run(Sub() add.Textboxx1.Text = "ann@example.org")
         Assert.Equal(refused, Refusals(add))
+        ' A name with no "@" has no domain for the store.
+        Run(Sub()
+                add.SwitchButton1.Value = False
+                add.Textboxx1.Text = "ann"
+            End Sub)
+        Press(add.ButtonX2)
+        Assert.Equal("You entered an invalid email ID. Please enter a correct email ID and then try again.", Answer())
         Assert.Equal(0, Run(Function() main.ListViewEx2.Items.Count))
         Assert.Null(Stored("ann@example.org"))
     End Sub
