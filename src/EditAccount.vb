@@ -40,6 +40,8 @@ Public Class EditAccount
 
         'Getting list view's index of selected item (account to be updated)
         Dim cq As Integer = Form1.ListViewEx2.SelectedIndices.Item(0)
+        ' A copy of the row, put back when the account store refuses the update.
+        Dim oldrow As ListViewItem = CType(Form1.ListViewEx2.Items.Item(cq).Clone(), ListViewItem)
 
         ''updating listview
         Form1.ListViewEx2.Items.Item(cq).Text = TextBoxX1.Text ' Account Name
@@ -76,13 +78,17 @@ Public Class EditAccount
 
 
         'updating account store.
-        updateaccountstore(TextBoxX1.Text, encryptedpass, TextBoxX3.Text, IntegerInput1.Value.ToString, CheckBoxX1.Checked.ToString, ComboBoxEx1.Items.Item(ComboBoxEx1.SelectedIndex).ToString, foldersadded)
+        If updateaccountstore(TextBoxX1.Text, encryptedpass, TextBoxX3.Text, IntegerInput1.Value.ToString, CheckBoxX1.Checked.ToString, ComboBoxEx1.Items.Item(ComboBoxEx1.SelectedIndex).ToString, foldersadded) = False Then
+            Form1.ListViewEx2.Items.Item(cq) = oldrow
+            oldrow.Selected = True
+            Exit Sub
+        End If
         MsgBox("Account successfully updated.")
         Me.Close()
     End Sub
 
-    Public Sub updateaccountstore(ByVal accountname As String, ByVal poppassword As String, ByVal popserver As String, ByVal popport As String, ByVal popssl As String, ByVal acctype As String, ByVal folders As String)
-        'Updating data to account store.
+    Public Function updateaccountstore(ByVal accountname As String, ByVal poppassword As String, ByVal popserver As String, ByVal popport As String, ByVal popssl As String, ByVal acctype As String, ByVal folders As String) As Boolean
+        'Updating data to account store; True when the update was written.
         Try
             Dim accountstore As String = My.Settings.AccountStoreConnectionString
             Dim oleDbConn As New OleDb.OleDbConnection(accountstore) 'connecting to AccountStore
@@ -110,10 +116,12 @@ Public Class EditAccount
             oleDbConn = Nothing
             oledbcmd.Dispose()
             oledbcmd = Nothing
+            Return True
         Catch ierror As OleDb.OleDbException
             MsgBox(ierror.Message)
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         ''Get values of POPServer, POPPort and EnableSSL from the account store when user clicks on Get Settings button.
