@@ -6,19 +6,19 @@ Module SaveSelList
     Public Sub Savetextsel(savefilepath As String)
         If Form1.ListViewEx1.SelectedItems.Count > 0 Then
             ' "test" marks that no row has been added yet, so the first text is not preceded by a
-            ' comma.
+            ' line break.
             Dim sel As String = "test"
             For i As Integer = 0 To Form1.ListViewEx1.SelectedItems.Count - 1
 
                 If sel = "test" Then
                     sel = Form1.ListViewEx1.SelectedItems(i).Text
                 Else
-                    sel = sel & "," & Form1.ListViewEx1.SelectedItems(i).Text
+                    sel = sel & vbCrLf & Form1.ListViewEx1.SelectedItems(i).Text
                 End If
             Next
-            ' Splitting on commas gives one array element per joined text, and WriteAllLines puts
-            ' each element on its own line.
-            Dim result = sel.Split(","c)
+            ' Splitting on the line breaks gives one array element per joined text, commas and
+            ' all, and WriteAllLines puts each element on its own line.
+            Dim result = sel.Split(New String() {vbCrLf}, StringSplitOptions.None)
 
             System.IO.File.WriteAllLines(savefilepath, result)
 
