@@ -8,13 +8,14 @@ Public Class GetCount
     Public Function Returncount(ByVal maildetail As String) As Long
         Try
         
-        ' Field order: 0 user, 1 host, 2 port, 3 password, 4 Boolean text.
+        ' Field order: 0 user, 1 host, 2 port, 3 password, last Boolean text; a password may hold
+        ' commas, so it is all that lies between the port and the last field.
         Dim mailarray As String() = maildetail.Split(","c)
             Dim username As String = mailarray(0)
             Dim containingmailhost As String = mailarray(1)
             Dim port As String = mailarray(2)
-            Dim password As String = mailarray(3)
-            Dim ssl As Boolean = CBool(mailarray(4))
+            Dim password As String = String.Join(",", mailarray, 3, mailarray.Length - 4)
+            Dim ssl As Boolean = CBool(mailarray(mailarray.Length - 1))
 
 
             Dim mymailMan As New Chilkat.MailMan

@@ -80,16 +80,17 @@ Public Class GetEmailFromAccountPOP
         Dim eml As Chilkat.Email
 
         ' Fields are positional: user, host, port, password, SSL flag, for example
-        ' "user,host,995,pass,True". Fewer than five fields throws on the index lookups below.
+        ' "user,host,995,pass,True". Fewer than five fields throws on the lookups below. A password
+        ' may hold commas, so it is all that lies between the port and the last field.
         Dim parts() As String = item.Split(",")
 
         Dim popusername As String = parts(0)
         Dim pophostname As String = parts(1)
         Dim popport As String = parts(2)
-        Dim poppass As String = parts(3)
+        Dim poppass As String = String.Join(",", parts, 3, parts.Length - 4)
         ' The text is converted implicitly, so it must read as a Boolean, such as "True" or
         ' "False".
-        Dim popssl As Boolean = parts(4)
+        Dim popssl As Boolean = parts(parts.Length - 1)
 
         ' success records only the unlock result here. It is later set to False only when no
         ' headers arrive.
