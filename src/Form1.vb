@@ -77,7 +77,12 @@ Public Class Form1
         Next
         Me.Invoke(Sub()
                       For Each record As String In records
-                          ListViewEx1.Items.Add(New ListViewItem(record.Split(","c)))
+                          ' A record is a line of CSV fields: a quoted field keeps its commas.
+                          Using fields As New FileIO.TextFieldParser(New IO.StringReader(record))
+                              fields.SetDelimiters(",")
+                              fields.TrimWhiteSpace = False
+                              ListViewEx1.Items.Add(New ListViewItem(fields.ReadFields()))
+                          End Using
                       Next
                   End Sub)
     End Sub

@@ -2,6 +2,17 @@ Imports System.Text
 
 Module SaveList
     ''' <summary>
+    ''' A field as CSV writes it: in double quotes, with its quotes doubled, when it holds a comma or
+    ''' a quote, so that it stays one field; otherwise as it is.
+    ''' </summary>
+    Public Function Csvfield(ByVal text As String) As String
+        If InStr(text, ",") > 0 Or InStr(text, """") > 0 Then
+            Return """" & Replace(text, """", """""") & """"
+        End If
+        Return text
+    End Function
+
+    ''' <summary>
     ''' Writes every row's first column, one per line, overwriting the file. An empty list writes no
     ''' file and shows no message.
     ''' </summary>
@@ -29,8 +40,9 @@ Module SaveList
 
             For i As Integer = 0 To Form1.ListViewEx1.Items.Count - 1
 
-                ' Each row needs at least four columns, since SubItems(3) is read.
-                sb.AppendLine(Form1.ListViewEx1.Items(i).Text & "," & Form1.ListViewEx1.Items(i).SubItems(1).Text & "," & Form1.ListViewEx1.Items(i).SubItems(2).Text & "," & Form1.ListViewEx1.Items(i).SubItems(3).Text)
+                ' Each row needs at least four columns, since SubItems(3) is read. A value with a
+                ' comma or a quote is quoted, so that it stays in its column.
+                sb.AppendLine(Csvfield(Form1.ListViewEx1.Items(i).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(3).Text))
             Next
 
 
@@ -50,7 +62,7 @@ Module SaveList
             For i As Integer = 0 To Form1.ListViewEx1.Items.Count - 1
 
                 ' Builds the same comma-separated lines as Savecsv, so the result is plain text.
-                sb.AppendLine(Form1.ListViewEx1.Items(i).Text & "," & Form1.ListViewEx1.Items(i).SubItems(1).Text & "," & Form1.ListViewEx1.Items(i).SubItems(2).Text & "," & Form1.ListViewEx1.Items(i).SubItems(3).Text)
+                sb.AppendLine(Csvfield(Form1.ListViewEx1.Items(i).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(3).Text))
             Next
 
 

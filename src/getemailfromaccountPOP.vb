@@ -131,15 +131,16 @@ Public Class GetEmailFromAccountPOP
                 eml = emailbundles.GetEmail(index)
 
                 ' Each record holds the address, display name, subject, account and the fixed
-                ' folder label "Inbox".
-                Dim emailtowrite As String = eml.FromAddress & "," & eml.FromName & "," & eml.Subject & "," & popusername & "," & "Inbox"
+                ' folder label "Inbox". A field with a comma or a quote is quoted (Csvfield), so
+                ' that it stays one field.
+                Dim emailtowrite As String = Csvfield(eml.FromAddress) & "," & Csvfield(eml.FromName) & "," & Csvfield(eml.Subject) & "," & popusername & "," & "Inbox"
 
                 emailarray.Append(emailtowrite)
 
                 Dim i As Integer
                 For i = 0 To eml.NumTo - 1
 
-                    emailtowrite = eml.GetToAddr(i) & "," & eml.GetToName(i) & "," & eml.Subject & "," & popusername & "," & "Inbox"
+                    emailtowrite = Csvfield(eml.GetToAddr(i)) & "," & Csvfield(eml.GetToName(i)) & "," & Csvfield(eml.Subject) & "," & popusername & "," & "Inbox"
                     emailarray.Append(emailtowrite)
 
                 Next
@@ -147,7 +148,7 @@ Public Class GetEmailFromAccountPOP
                 Dim s As Integer
                 For s = 0 To eml.NumCC - 1
 
-                    emailtowrite = eml.GetCcAddr(s) & "," & eml.GetCcName(s) & "," & eml.Subject & "," & popusername & "," & "Inbox"
+                    emailtowrite = Csvfield(eml.GetCcAddr(s)) & "," & Csvfield(eml.GetCcName(s)) & "," & Csvfield(eml.Subject) & "," & popusername & "," & "Inbox"
 
                     emailarray.Append(emailtowrite)
                 Next
@@ -174,7 +175,7 @@ Public Class GetEmailFromAccountPOP
                         For indexbody = 0 To emailarraybody.Count - 1
                             ' An address found in the body has no display name, so its name field
                             ' is empty and the record keeps the header records' five fields.
-                            emailtowrite = emailarraybody.GetString(indexbody) & "," & "," & eml.Subject & "," & popusername & "," & "Inbox"
+                            emailtowrite = emailarraybody.GetString(indexbody) & "," & "," & Csvfield(eml.Subject) & "," & popusername & "," & "Inbox"
                             emailarray.Append(emailtowrite)
                         Next
                     End If

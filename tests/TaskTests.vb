@@ -101,9 +101,9 @@ Subject: Port
 
 x
 ")
-        Mailbox(Carol, "From: hal@example.org
+        Mailbox(Carol, "From: ""Lee, Hal"" <hal@example.org>
 To: carol@example.test
-Subject: Comma
+Subject: Lunch, Friday
 
 x
 ")
@@ -111,7 +111,7 @@ x
         Dim b As ListViewItem = Queue(Bob, "bobpass")
         ' Total, too, is counted on the account's own port.
         Dim d As ListViewItem = Queue(Dave, "davepass", "1110")
-        ' A password may hold a comma.
+        ' A password, a name and a subject may hold a comma.
         Dim c As ListViewItem = Queue(Carol, "carol,pass")
         StartTask(False)
         Dim rows As List(Of String) = Results()
@@ -121,13 +121,13 @@ x
                       "ann@example.org|Ann Lee|Hello|alice@example.test|Inbox",
                       "bob@example.test||Ping|bob@example.test|Inbox",
                       "carl@example.net|Carl|Hello|alice@example.test|Inbox",
-                      "carol@example.test||Comma|carol@example.test|Inbox",
+                      "carol@example.test||Lunch, Friday|carol@example.test|Inbox",
                       "dan@example.com||Plans|alice@example.test|Inbox",
                       "dave@example.test||Port|dave@example.test|Inbox",
                       "eve@example.com|Eve|Plans|alice@example.test|Inbox",
                       "fay@example.org|Fay|Ping|bob@example.test|Inbox",
                       "gus@example.org||Port|dave@example.test|Inbox",
-                      "hal@example.org||Comma|carol@example.test|Inbox"}, rows)
+                      "hal@example.org|Lee, Hal|Lunch, Friday|carol@example.test|Inbox"}, rows)
         Assert.Equal("2", Cell(a, 6))
         Assert.Equal("alice@example.test: 2 email(s) found in Inbox", Cell(a, 5))
         Assert.Equal("1", Cell(b, 6))
