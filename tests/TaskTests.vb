@@ -47,8 +47,8 @@ Public Class TaskTests
 
     ''' <summary>Queues an account as AddAccount does: name, server, port, encrypted password, SSL,
     ''' status, total, type, folders.</summary>
-    Private Function Queue(ByVal user As String, ByVal pass As String, Optional ByVal port As String = "110") As ListViewItem
-        Return Run(Function() main.ListViewEx2.Items.Add(New ListViewItem({user, "127.0.0.1", port, Crypto.Encrypt(pass, "astgd"), "False", "N/A", "N/A", "POP", "All"})))
+    Private Function Queue(ByVal user As String, ByVal pass As String, Optional ByVal port As String = "110", Optional ByVal ssl As String = "False") As ListViewItem
+        Return Run(Function() main.ListViewEx2.Items.Add(New ListViewItem({user, "127.0.0.1", port, Crypto.Encrypt(pass, "astgd"), ssl, "N/A", "N/A", "POP", "All"})))
     End Function
 
     ''' <summary>Start Task, choose the options, Proceed.</summary>
@@ -108,7 +108,8 @@ Subject: Lunch, Friday
 x
 ")
         Dim a As ListViewItem = Queue(Alice, "alicepass")
-        Dim b As ListViewItem = Queue(Bob, "bobpass")
+        ' SSL from the start (POP3S), for the messages and their Total alike.
+        Dim b As ListViewItem = Queue(Bob, "bobpass", "1995", "True")
         ' Total, too, is counted on the account's own port.
         Dim d As ListViewItem = Queue(Dave, "davepass", "1110")
         ' A password, a name and a subject may hold a comma.
