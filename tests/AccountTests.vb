@@ -1,6 +1,6 @@
 ''' <summary>
-''' Issue 3: accounts added, edited and kept in the account store, reached from the main window as a
-''' user reaches them. Each test gets a fresh store, an empty queue and new dialogs.
+''' Accounts added, edited and kept in the account store, reached from the main window as a user
+''' reaches them. Each test gets a fresh store, an empty queue and new dialogs.
 ''' </summary>
 Public Class AccountTests
     Implements IDisposable
