@@ -74,15 +74,13 @@ Public Class GetEmailFromAccountPOP
 
     Public Sub getemailbundle()
 
-        Dim item As String = maildetail
-
         Dim emailbundles As Chilkat.EmailBundle
         Dim eml As Chilkat.Email
 
         ' Fields are positional: user, host, port, password, SSL flag, for example
         ' "user,host,995,pass,True". Fewer than five fields throws on the lookups below. A password
         ' may hold commas, so it is all that lies between the port and the last field.
-        Dim parts() As String = item.Split(",")
+        Dim parts() As String = maildetail.Split(",")
 
         Dim popusername As String = parts(0)
         Dim pophostname As String = parts(1)
@@ -111,7 +109,7 @@ Public Class GetEmailFromAccountPOP
             mailman.HttpProxyHostname = My.Settings.proxyaddress
             mailman.HttpProxyPort = My.Settings.proxyport
             If My.Settings.proxyauth = True Then
-                mailman.HttpProxyAuthMethod = ("Login")
+                mailman.HttpProxyAuthMethod = "Login"
                 mailman.HttpProxyUsername = My.Settings.ProxyUser
                 mailman.HttpProxyPassword = My.Settings.ProxyPass
             End If
@@ -166,10 +164,7 @@ Public Class GetEmailFromAccountPOP
                     End If
 
                     If Not longeml Is Nothing And processemailbody = True Then
-                        Dim emailarraybody As New Chilkat.StringArray
-
-
-                        emailarraybody = ExtractEmailFromEmailBody.extractemailfromtext(longeml.Body)
+                        Dim emailarraybody As Chilkat.StringArray = ExtractEmailFromEmailBody.extractemailfromtext(longeml.Body)
 
                         Dim indexbody As Integer
                         For indexbody = 0 To emailarraybody.Count - 1
