@@ -1,5 +1,4 @@
 Public Class AddAccount
-    Dim crypto As New Crypto
     Dim validaccount As New ValidateAccount
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
@@ -51,31 +50,31 @@ Public Class AddAccount
         End If
 
         Form1.ListViewEx2.Items.Add(Me.Textboxx1.Text)
-        Dim itemcount As Integer
-        itemcount = Form1.ListViewEx2.Items.Count - 1
+        Dim itemindex As Integer
+        itemindex = Form1.ListViewEx2.Items.Count - 1
         ' Sub-item order is server, port, encrypted password, SSL, two "N/A", type, then folders.
-        Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add(Me.TextBoxX3.Text)
-        Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add(Me.IntegerInput1.Value.ToString)
-        Dim encryptedpasswords As String
+        Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add(Me.TextBoxX3.Text)
+        Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add(Me.IntegerInput1.Value.ToString)
+        Dim encryptedpassword As String
         ' Only the encrypted password goes into the list and the database.
-        encryptedpasswords = crypto.Encrypt(Me.TextBoxX2.Text, "astgd")
-        Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add(encryptedpasswords)
+        encryptedpassword = Crypto.Encrypt(Me.TextBoxX2.Text, "astgd")
+        Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add(encryptedpassword)
         If (Me.CheckBoxX1.Checked) Then
-            Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add("True")
+            Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add("True")
         Else
-            Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add("False")
+            Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add("False")
         End If
 
-        Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add("N/A")
-        Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add("N/A")
+        Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add("N/A")
+        Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add("N/A")
         ' Load sets SelectedIndex to 0 and the list is DropDownList, so this index is valid.
-        Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add(Me.ComboBoxEx1.Items(Me.ComboBoxEx1.SelectedIndex).ToString)
+        Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add(Me.ComboBoxEx1.Items(Me.ComboBoxEx1.SelectedIndex).ToString)
         Dim selectedfolders As String = ""
         ' With the filter off the list shows "All", but selectedfolders stays "" and that empty
         ' string is what gets stored.
         If (SwitchButton1.Value = False) Then
 
-            Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add("All")
+            Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add("All")
         Else
 
             Dim i As Integer
@@ -93,11 +92,11 @@ Public Class AddAccount
 
             Next
 
-            Form1.ListViewEx2.Items.Item(itemcount).SubItems.Add(selectedfolders)
+            Form1.ListViewEx2.Items.Item(itemindex).SubItems.Add(selectedfolders)
         End If
-        If (Not Insertaccountstore(Me.Textboxx1.Text, encryptedpasswords, Me.TextBoxX3.Text, Me.IntegerInput1.Value.ToString, Me.CheckBoxX1.Checked.ToString, Me.ComboBoxEx1.Items(Me.ComboBoxEx1.SelectedIndex).ToString, selectedfolders)) Then
+        If (Not Insertaccountstore(Me.Textboxx1.Text, encryptedpassword, Me.TextBoxX3.Text, Me.IntegerInput1.Value.ToString, Me.CheckBoxX1.Checked.ToString, Me.ComboBoxEx1.Items(Me.ComboBoxEx1.SelectedIndex).ToString, selectedfolders)) Then
             ' The store refused the account, so the queue does not keep it either.
-            Form1.ListViewEx2.Items.RemoveAt(itemcount)
+            Form1.ListViewEx2.Items.RemoveAt(itemindex)
             Exit Sub
         End If
         MsgBox("Account successfully added.")
@@ -119,7 +118,7 @@ Public Class AddAccount
             ' Index 1 is the text after the first "@", so "a@b@c" gives "b"; a name with no "@"
             ' throws IndexOutOfRangeException, which this Catch does not handle (ButtonX2_Click
             ' refuses such a name).
-            Dim domain As String = (accountname.Split(CChar("@"))(1))
+            Dim domain As String = accountname.Split("@"c)(1)
             ' OLE DB binds "?" by position, so the AddWithValue calls must stay in this column
             ' order; the names given to them are not used for matching.
             Dim sqlquery = "INSERT INTO Table1 (AccName, AccPass, Popserver, Popport, EnableSSL, Custom1, Custom2, Custom3, IsSystem) VALUES (?,?,?,?,?,?,?,?,0)"
@@ -132,7 +131,7 @@ Public Class AddAccount
             cmd.Parameters.AddWithValue("Custom1", domain)
             cmd.Parameters.AddWithValue("Custom2", acctype)
             cmd.Parameters.AddWithValue("Custom3", folders)
-            Dim result As Integer = cmd.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
             conn.Close()
             conn.Dispose()
             conn = Nothing
@@ -161,7 +160,7 @@ Public Class AddAccount
         Try
             If (validaccount.IsValidEmailAddress(Me.Textboxx1.Text)) Then
                 Dim username As String = Me.Textboxx1.Text
-                Dim parts As String() = username.Split(CChar("@"))
+                Dim parts As String() = username.Split("@"c)
                 Dim domainname As String = LCase(parts(1))
 
                 Dim constring As String = My.Settings.AccountStoreConnectionString
@@ -263,8 +262,6 @@ Public Class AddAccount
 
         'Delete the selected mailboxes
         Dim selectedindices As New ArrayList
-        selectedindices.Clear()
-        Dim msgcount As Integer = 0
         Dim index As Integer
         ' The indices are copied first, and the single Fill comes after the loop, so each index
         ' still points at the list as it was shown.
