@@ -5,7 +5,6 @@ Imports System.Configuration
 ''' </summary>
 Public Class EditAccount
 
-    Dim cryptohelper As New Crypto
     Dim validaccount As New ValidateAccount
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
@@ -39,31 +38,31 @@ Public Class EditAccount
 
 
         'Getting list view's index of selected item (account to be updated)
-        Dim cq As Integer = Form1.ListViewEx2.SelectedIndices.Item(0)
+        Dim rowindex As Integer = Form1.ListViewEx2.SelectedIndices.Item(0)
         ' A copy of the row, put back when the account store refuses the update.
-        Dim oldrow As ListViewItem = CType(Form1.ListViewEx2.Items.Item(cq).Clone(), ListViewItem)
+        Dim oldrow As ListViewItem = CType(Form1.ListViewEx2.Items.Item(rowindex).Clone(), ListViewItem)
 
         ''updating listview
-        Form1.ListViewEx2.Items.Item(cq).Text = TextBoxX1.Text ' Account Name
+        Form1.ListViewEx2.Items.Item(rowindex).Text = TextBoxX1.Text ' Account Name
         ' SubItem indexes 1 to 8 must follow the column order of ListViewEx2.
-        Form1.ListViewEx2.Items.Item(cq).SubItems.Item(1).Text = TextBoxX3.Text 'POP Server Name
-        Form1.ListViewEx2.Items.Item(cq).SubItems.Item(2).Text = IntegerInput1.Value.ToString 'POP Port
+        Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(1).Text = TextBoxX3.Text 'POP Server Name
+        Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(2).Text = IntegerInput1.Value.ToString 'POP Port
         ' The list and the store receive the same encrypted string.
         Dim encryptedpass As String = Crypto.Encrypt(TextBoxX2.Text, "astgd")
-        Form1.ListViewEx2.Items.Item(cq).SubItems.Item(3).Text = encryptedpass 'Password
+        Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(3).Text = encryptedpass 'Password
         If CheckBoxX1.Checked = True Then 'Is SSL Enabled?
-            Form1.ListViewEx2.Items.Item(cq).SubItems.Item(4).Text = "True"
+            Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(4).Text = "True"
         Else
-            Form1.ListViewEx2.Items.Item(cq).SubItems.Item(4).Text = "False"
+            Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(4).Text = "False"
         End If
-        Form1.ListViewEx2.Items.Item(cq).SubItems.Item(5).Text = "N/A" 'Status
-        Form1.ListViewEx2.Items.Item(cq).SubItems.Item(6).Text = "N/A" 'Total
-        Form1.ListViewEx2.Items.Item(cq).SubItems.Item(7).Text = ComboBoxEx1.Items.Item(ComboBoxEx1.SelectedIndex).ToString 'Account Type
+        Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(5).Text = "N/A" 'Status
+        Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(6).Text = "N/A" 'Total
+        Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(7).Text = ComboBoxEx1.Items.Item(ComboBoxEx1.SelectedIndex).ToString 'Account Type
         Dim foldersadded As String = ""
         ' With the filter off, the list shows "All" but foldersadded stays "", so the store gets
         ' an empty Custom3.
         If SwitchButton1.Value = False Then
-            Form1.ListViewEx2.Items.Item(cq).SubItems.Item(8).Text = "All"
+            Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(8).Text = "All"
         Else
             ' Selected folder names are joined with "|", e.g. INBOX and Sent give "INBOX|Sent".
             For i As Integer = 0 To ListBox1.SelectedIndices.Count - 1
@@ -73,13 +72,13 @@ Public Class EditAccount
                     foldersadded = foldersadded & "|" & ListBox1.GetItemText(ListBox1.Items(ListBox1.SelectedIndices(i)))
                 End If
             Next
-            Form1.ListViewEx2.Items.Item(cq).SubItems.Item(8).Text = foldersadded
+            Form1.ListViewEx2.Items.Item(rowindex).SubItems.Item(8).Text = foldersadded
         End If
 
 
         'updating account store.
         If updateaccountstore(TextBoxX1.Text, encryptedpass, TextBoxX3.Text, IntegerInput1.Value.ToString, CheckBoxX1.Checked.ToString, ComboBoxEx1.Items.Item(ComboBoxEx1.SelectedIndex).ToString, foldersadded) = False Then
-            Form1.ListViewEx2.Items.Item(cq) = oldrow
+            Form1.ListViewEx2.Items.Item(rowindex) = oldrow
             oldrow.Selected = True
             Exit Sub
         End If
@@ -95,8 +94,8 @@ Public Class EditAccount
             oleDbConn.Open()
             ' accountname must contain "@". The part after the first "@" is stored as Custom1, the
             ' key Get Settings looks up by domain.
-            Dim accountidtoupdate() As String = CStr(accountname).Split("@"c)
-            Dim customtemp1 As String = accountidtoupdate(1)
+            Dim accountnameparts() As String = accountname.Split("@"c)
+            Dim domain As String = accountnameparts(1)
             ' OleDb parameters are matched by position, not name, so the AddWithValue calls must
             ' stay in the same order as the ? marks. IsSystem is set to 0 on every edit.
             Dim cmdUpdate As String = "UPDATE Table1 SET AccPass=?, Popserver=?, Popport=?, EnableSSL=?, Custom1=?, Custom2=?, Custom3=?, IsSystem=0 WHERE AccName=?" 'UPDATE statement
@@ -105,12 +104,12 @@ Public Class EditAccount
             oledbcmd.Parameters.AddWithValue("@Popserver", If(popserver, ""))
             oledbcmd.Parameters.AddWithValue("@Popport", If(popport, ""))
             oledbcmd.Parameters.AddWithValue("@EnableSSL", If(popssl, ""))
-            oledbcmd.Parameters.AddWithValue("@Custom1", If(customtemp1, ""))
+            oledbcmd.Parameters.AddWithValue("@Custom1", If(domain, ""))
             oledbcmd.Parameters.AddWithValue("@Custom2", If(acctype, ""))
             oledbcmd.Parameters.AddWithValue("@Custom3", If(folders, ""))
             oledbcmd.Parameters.AddWithValue("@AccName", accountname)
             ' If no row has this AccName, nothing is updated and no error is raised.
-            Dim rows As Integer = oledbcmd.ExecuteNonQuery
+            oledbcmd.ExecuteNonQuery()
             oleDbConn.Close()
             oleDbConn.Dispose()
             oleDbConn = Nothing
@@ -142,7 +141,7 @@ Public Class EditAccount
                 oledbdread = oledbcmd.ExecuteReader(CommandBehavior.CloseConnection)
                 oledbdread.Read()
                 If oledbdread.HasRows Then
-                    TextBoxX3.Text = CStr(oledbdread.Item(0).ToString)
+                    TextBoxX3.Text = oledbdread.Item(0).ToString
                     IntegerInput1.Value = CInt(oledbdread.Item(1))
                     CheckBoxX1.Checked = CBool(oledbdread.Item(2))
                     ' A server name starting with "pop" selects POP (index 1), anything else IMAP
@@ -198,13 +197,13 @@ Public Class EditAccount
 
     Private Sub ButtonX4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX4.Click
         'Add new mailbox folder to the list
-        Dim outBox As String = InputBox("Enter Mailbox name.", "Enter new mailbox name.")
+        Dim newfolder As String = InputBox("Enter Mailbox name.", "Enter new mailbox name.")
         ' InputBox returns "" both for empty input and for Cancel.
-        If outBox = "" Then
+        If newfolder = "" Then
             Exit Sub
         End If
         Try
-            Table2TableAdapter.InsertQuery(outBox) 'Inserting new mailbox folder to the account store.
+            Table2TableAdapter.InsertQuery(newfolder) 'Inserting new mailbox folder to the account store.
             ' ClearBeforeFill is True, so the refill replaces the list instead of appending to it.
             Table2TableAdapter.Fill(DataSet1.Table2)
             Me.Refresh()
@@ -214,29 +213,28 @@ Public Class EditAccount
     End Sub
     Private Sub ButtonX5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonX5.Click
         'Deleting selected mailbox folders from the list
-        Dim x As DialogResult
-        ' MsgBoxResult.No and DialogResult.No share the value 7, so the cast compares correctly.
-        x = CType(MsgBox("The selected mailbox will be deleted. Continue?", MsgBoxStyle.YesNo), DialogResult)
-        If x = DialogResult.No Then
+        Dim confirmation As DialogResult
+        ' MsgBoxResult.No and DialogResult.No share the value 7, so the conversion compares correctly.
+        confirmation = MsgBox("The selected mailbox will be deleted. Continue?", MsgBoxStyle.YesNo)
+        If confirmation = DialogResult.No Then
             Exit Sub
         End If
 
-        Dim selectedmailboxid As New ArrayList
-        selectedmailboxid.Clear()
+        Dim selectedindices As New ArrayList
         Dim i As Integer
         ' Indices are collected before any delete, and the list is refilled only after the loop,
         ' so each index still points at the row the user picked.
         For i = 0 To ListBox1.SelectedItems.Count - 1 'Looping through selected items
-            selectedmailboxid.Add(ListBox1.SelectedIndices(i))
+            selectedindices.Add(ListBox1.SelectedIndices(i))
         Next
         'Delete from account store on user mailbox.
-        For i = 0 To selectedmailboxid.Count - 1
+        For i = 0 To selectedindices.Count - 1
             ' The first 12 rows of the list are never deleted; only selected rows at index 12 or
             ' higher reach DeleteQuery.
-            If selectedmailboxid(i) < 12 Then
+            If selectedindices(i) < 12 Then
                 Continue For
             End If
-            Table2TableAdapter.DeleteQuery(ListBox1.GetItemText(ListBox1.Items(CInt(selectedmailboxid.Item(i)))))
+            Table2TableAdapter.DeleteQuery(ListBox1.GetItemText(ListBox1.Items(CInt(selectedindices.Item(i)))))
         Next
         Table2TableAdapter.Fill(DataSet1.Table2)
         Me.Refresh()
@@ -246,8 +244,8 @@ Public Class EditAccount
         Table2TableAdapter.Fill(DataSet1.Table2)
 
         ' The dialog opens on the queue row selected in the main window, in its column order.
-        Dim cq As Integer = Form1.ListViewEx2.SelectedIndices.Item(0)
-        Dim account As ListViewItem = Form1.ListViewEx2.Items.Item(cq)
+        Dim rowindex As Integer = Form1.ListViewEx2.SelectedIndices.Item(0)
+        Dim account As ListViewItem = Form1.ListViewEx2.Items.Item(rowindex)
         TextBoxX1.Text = account.Text
         TextBoxX3.Text = account.SubItems.Item(1).Text
         IntegerInput1.Value = CInt(account.SubItems.Item(2).Text)
