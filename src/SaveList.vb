@@ -13,6 +13,14 @@ Module SaveList
     End Function
 
     ''' <summary>
+    ''' A results row as one CSV line: address, name, subject and account. The row needs at least
+    ''' four columns, since SubItems(3) is read.
+    ''' </summary>
+    Public Function Csvrow(ByVal row As ListViewItem) As String
+        Return Csvfield(row.Text) & "," & Csvfield(row.SubItems(1).Text) & "," & Csvfield(row.SubItems(2).Text) & "," & Csvfield(row.SubItems(3).Text)
+    End Function
+
+    ''' <summary>
     ''' Writes every row's first column, one per line, overwriting the file. An empty list writes no
     ''' file and shows no message.
     ''' </summary>
@@ -40,9 +48,8 @@ Module SaveList
 
             For i As Integer = 0 To Form1.ListViewEx1.Items.Count - 1
 
-                ' Each row needs at least four columns, since SubItems(3) is read. A value with a
-                ' comma or a quote is quoted, so that it stays in its column.
-                sb.AppendLine(Csvfield(Form1.ListViewEx1.Items(i).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(3).Text))
+                ' A value with a comma or a quote is quoted, so that it stays in its column.
+                sb.AppendLine(Csvrow(Form1.ListViewEx1.Items(i)))
             Next
 
 
@@ -62,7 +69,7 @@ Module SaveList
             For i As Integer = 0 To Form1.ListViewEx1.Items.Count - 1
 
                 ' Builds the same comma-separated lines as Savecsv, so the result is plain text.
-                sb.AppendLine(Csvfield(Form1.ListViewEx1.Items(i).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.Items(i).SubItems(3).Text))
+                sb.AppendLine(Csvrow(Form1.ListViewEx1.Items(i)))
             Next
 
 

@@ -32,12 +32,11 @@ Module SaveSelList
             For i As Integer = 0 To Form1.ListViewEx1.SelectedItems.Count - 1
 
                 If sel = "test" Then
-                    ' Each selected row needs at least four columns. It becomes one line of four
-                    ' comma-separated values, each quoted when it holds a comma or a quote
-                    ' (Csvfield).
-                    sel = Csvfield(Form1.ListViewEx1.SelectedItems(i).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(3).Text)
+                    ' Each selected row becomes one line of four comma-separated values, each
+                    ' quoted when it holds a comma or a quote (Csvrow).
+                    sel = Csvrow(Form1.ListViewEx1.SelectedItems(i))
                 Else
-                    sel = sel & vbCrLf & Csvfield(Form1.ListViewEx1.SelectedItems(i).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(3).Text)
+                    sel = sel & vbCrLf & Csvrow(Form1.ListViewEx1.SelectedItems(i))
                 End If
             Next
             ' Rows are joined with vbCrLf and split on it, so the commas within a row stay on that
@@ -56,9 +55,9 @@ Module SaveSelList
             For i As Integer = 0 To Form1.ListViewEx1.SelectedItems.Count - 1
 
                 If sel = "test" Then
-                    sel = Csvfield(Form1.ListViewEx1.SelectedItems(i).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(3).Text)
+                    sel = Csvrow(Form1.ListViewEx1.SelectedItems(i))
                 Else
-                    sel = sel & vbCrLf & Csvfield(Form1.ListViewEx1.SelectedItems(i).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(1).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(2).Text) & "," & Csvfield(Form1.ListViewEx1.SelectedItems(i).SubItems(3).Text)
+                    sel = sel & vbCrLf & Csvrow(Form1.ListViewEx1.SelectedItems(i))
 
                 End If
             Next
